@@ -1,0 +1,6 @@
+Namespace Pelravia.WebLibrary
+    Public Enum eControlState
+        Disabled
+        Reset
+    End Enum
+End Namespace
