@@ -33,8 +33,8 @@ Public Class ChangeLoginName
         Try
 
             isUpdated = obj.UpdateLoginName(SessionHelper.User.UserId, uxOldLoginName.Text.Trim, uxNewLoginName.Text.Trim, uxConfirmNewLoginName.Text.Trim)
-            ' Close runs here only when the call returns. If it throws, Close is skipped here and
-            ' runs in the Catch instead.
+            ' Close runs here only when the call returns. If it throws, the channel may be faulted,
+            ' so the Catch aborts the client instead.
             obj.Close()
             ' A False result without an exception shows no message, because it was cleared above,
             ' and leaves the form enabled.
@@ -48,7 +48,7 @@ Public Class ChangeLoginName
             End If
         Catch ex As Exception
             uxMessage.Text = ex.Message
-            obj.Close()
+            obj.Abort()
             uxOldLoginName.Focus()
         End Try
     End Sub
