@@ -28,14 +28,14 @@ Public Class ChangeLoginName
     End Property
     Protected Sub uxChangeLoginName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles uxChangeLoginName.Click
         Dim isUpdated As Boolean = False
-        Dim obj As New AuthenticationClient
+        Dim client As New AuthenticationClient
         uxMessage.Text = String.Empty
         Try
 
-            isUpdated = obj.UpdateLoginName(SessionHelper.User.UserId, uxOldLoginName.Text.Trim, uxNewLoginName.Text.Trim, uxConfirmNewLoginName.Text.Trim)
+            isUpdated = client.UpdateLoginName(SessionHelper.User.UserId, uxOldLoginName.Text.Trim, uxNewLoginName.Text.Trim, uxConfirmNewLoginName.Text.Trim)
             ' Close runs here only when the call returns. If it throws, the channel may be faulted,
             ' so the Catch aborts the client instead.
-            obj.Close()
+            client.Close()
             ' A False result without an exception shows no message, because it was cleared above,
             ' and leaves the form enabled.
             If isUpdated Then
@@ -48,7 +48,7 @@ Public Class ChangeLoginName
             End If
         Catch ex As Exception
             uxMessage.Text = ex.Message
-            obj.Abort()
+            client.Abort()
             uxOldLoginName.Focus()
         End Try
     End Sub
